@@ -100,8 +100,8 @@ Module feed
             itemTitle = pTitle
             itemLink = pLink
             itemDescription = pDescription
-            ' The date is stamped when the item is created, and the setters below never change it.
-            ' Items loaded by readXML therefore carry the load time.
+            ' The date is stamped when the item is created; readXML sets a loaded item's date from
+            ' its pubDate with setDate.
             itemDate = Now()
         End Sub
 
@@ -131,6 +131,10 @@ Module feed
 
         Public Sub setDescription(ByVal pDescription As String)
             itemDescription = pDescription
+        End Sub
+
+        Public Sub setDate(ByVal pDate As DateTime)
+            itemDate = pDate
         End Sub
 
     End Class
@@ -165,15 +169,17 @@ Module feed
             streamWriter.WriteLine("<?xml version=""1.0""?>")
             streamWriter.WriteLine("<rss version=""2.0"">")
             streamWriter.WriteLine("  <channel>")
-            If chanTitle <> "" Then streamWriter.WriteLine("    <title>" & chanTitle & "</title>")
-            If chanTitle <> "" Then streamWriter.WriteLine("    <link>" & chanLink & "</link>")
-            If chanTitle <> "" Then streamWriter.WriteLine("    <description>" & chanDescription & "</description>")
+            ' Text is escaped, so an ampersand or a less-than sign keeps the file well-formed.
+            If chanTitle <> "" Then streamWriter.WriteLine("    <title>" & System.Security.SecurityElement.Escape(chanTitle) & "</title>")
+            If chanLink <> "" Then streamWriter.WriteLine("    <link>" & System.Security.SecurityElement.Escape(chanLink) & "</link>")
+            If chanDescription <> "" Then streamWriter.WriteLine("    <description>" & System.Security.SecurityElement.Escape(chanDescription) & "</description>")
             For Each feedItem As feed.Item In chanItems
                 streamWriter.WriteLine("    <item>")
-                streamWriter.WriteLine("      <title>" & feedItem.getTitle() & "</title>")
-                streamWriter.WriteLine("      <link>" & feedItem.getLink() & "</link>")
-                streamWriter.WriteLine("      <pubDate>" & feedItem.getDate() & "</pubDate>")
-                streamWriter.WriteLine("      <description>" & feedItem.getDescription() & "</description>")
+                streamWriter.WriteLine("      <title>" & System.Security.SecurityElement.Escape(feedItem.getTitle()) & "</title>")
+                streamWriter.WriteLine("      <link>" & System.Security.SecurityElement.Escape(feedItem.getLink()) & "</link>")
+                ' RFC 822 date in GMT, as RSS 2.0 asks.
+                streamWriter.WriteLine("      <pubDate>" & feedItem.getDate().ToUniversalTime().ToString("r") & "</pubDate>")
+                streamWriter.WriteLine("      <description>" & System.Security.SecurityElement.Escape(feedItem.getDescription()) & "</description>")
                 streamWriter.WriteLine("    </item>")
             Next
             streamWriter.WriteLine("  </channel>")
@@ -226,10 +232,16 @@ Module feed
         xmlItems = doc("rss")("channel").ChildNodes
         For i As Integer = 0 To xmlItems.Count - 1
             If xmlItems.Item(i).Name = "item" Then
+                ' A missing element leaves its value empty, not the previous item's.
+                title = Nothing
+                link = Nothing
+                description = Nothing
                 title = xmlItems.Item(i)("title").InnerText
                 link = xmlItems.Item(i)("link").InnerText
                 description = xmlItems.Item(i)("description").InnerText
                 Dim newItem As Item = New feed.Item(title, link, description)
+                ' Without a pubDate that parses, the item keeps the load time.
+                newItem.setDate(DateTime.Parse(xmlItems.Item(i)("pubDate").InnerText, System.Globalization.CultureInfo.InvariantCulture))
                 ' Loaded items are appended; nothing in this method clears the existing list.
                 addItem(newItem)
             End If

@@ -17,7 +17,7 @@ Public Class FeedTests
     End Sub
 
     Private Sub addTwoItems()
-        feed.addItem(New feed.Item("A", "http://a/", "first"))
+        feed.addItem(New feed.Item("A", "http://a/", "first & <b>"))
         feed.addItem(New feed.Item("B", "http://b/", "second"))
         Forms.frmMain.updateItems()
     End Sub
@@ -106,42 +106,53 @@ Public Class FeedTests
         Dim path As String = IO.Path.GetTempFileName()
         Try
             addTwoItems()
-            Forms.frmMain.txtTitle.Text = "T"
+            Forms.frmMain.txtTitle.Text = "T & <T>"
             Forms.frmMain.txtLink.Text = "http://t/"
             Forms.frmMain.txtDescription.Text = "D"
             ' With a file already set, Save writes to it without asking.
             feed.setFile(path)
             Forms.frmMain.btnSave.PerformClick()
+            Assert.Matches("<pubDate>\w{3}, \d\d \w{3} \d{4} \d\d:\d\d:\d\d GMT</pubDate>", IO.File.ReadAllText(path))
 
             feed.destroy()
             feed.readXML(path)
 
             Assert.Equal(path, feed.getFile())
-            Assert.Equal({"T", "http://t/", "D"}, {feed.getTitle(), feed.getLink(), feed.getDescription()})
+            Assert.Equal({"T & <T>", "http://t/", "D"}, {feed.getTitle(), feed.getLink(), feed.getDescription()})
             Assert.Equal(2, feed.getItems().Count)
-            Assert.Equal({"A", "http://a/", "first"}, {feed.getItems()(0).getTitle(), feed.getItems()(0).getLink(), feed.getItems()(0).getDescription()})
+            Assert.Equal({"A", "http://a/", "first & <b>"}, {feed.getItems()(0).getTitle(), feed.getItems()(0).getLink(), feed.getItems()(0).getDescription()})
             Assert.Equal({"B", "http://b/", "second"}, {feed.getItems()(1).getTitle(), feed.getItems()(1).getLink(), feed.getItems()(1).getDescription()})
+
+            ' Link and description are saved without a title too.
+            Forms.frmMain.txtTitle.Text = ""
+            Forms.frmMain.btnSave.PerformClick()
+            feed.destroy()
+            feed.readXML(path)
+            Assert.Equal({Nothing, "http://t/", "D"}, {feed.getTitle(), feed.getLink(), feed.getDescription()})
         Finally
             IO.File.Delete(path)
         End Try
     End Sub
 
     <Fact>
-    Public Sub readXML_throws_on_a_file_that_is_not_XML_and_loads_an_item_that_lacks_an_element()
+    Public Sub readXML_throws_on_a_file_that_is_not_XML_and_keeps_each_item_its_own_date_and_elements()
         Dim path As String = IO.Path.GetTempFileName()
         Try
             IO.File.WriteAllText(path, "just text")
             Assert.ThrowsAny(Of Xml.XmlException)(Sub() feed.readXML(path))
 
-            IO.File.WriteAllText(path, "<rss><channel><title>T</title><item><title>A</title><description>D</description></item></channel></rss>")
+            IO.File.WriteAllText(path, "<rss><channel><title>T</title>" &
+                "<item><title>A</title><link>http://a/</link><pubDate>Mon, 02 Mar 2026 08:00:00 GMT</pubDate><description>D</description></item>" &
+                "<item><title>B</title><description>E</description></item></channel></rss>")
             feed.destroy()
             feed.readXML(path)
 
             Assert.Equal("T", feed.getTitle())
-            Assert.Equal(1, feed.getItems().Count)
-            Assert.Equal("A", feed.getItems()(0).getTitle())
-            Assert.Null(feed.getItems()(0).getLink())
-            Assert.Equal("D", feed.getItems()(0).getDescription())
+            Assert.Equal(2, feed.getItems().Count)
+            Assert.Equal(New DateTime(2026, 3, 2, 8, 0, 0, DateTimeKind.Utc), feed.getItems()(0).getDate().ToUniversalTime())
+            Assert.Equal("B", feed.getItems()(1).getTitle())
+            Assert.Null(feed.getItems()(1).getLink())
+            Assert.Equal("E", feed.getItems()(1).getDescription())
         Finally
             IO.File.Delete(path)
         End Try
