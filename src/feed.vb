@@ -146,8 +146,8 @@ Module feed
     ''' <summary>
     ''' The index must be 0 to Count-1, or RemoveAt throws.
     ''' </summary>
-    Sub removeItem(ByVal pItem As Integer)
-        chanItems.RemoveAt(pItem)
+    Sub removeItem(ByVal pIndex As Integer)
+        chanItems.RemoveAt(pIndex)
     End Sub
 
     ''' <summary>
